@@ -17,6 +17,13 @@ Public Class Form2
         Me.Top = Form3.Top
     End Sub
 
+    Private Sub Form2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' Records where the left button went down, for MouseMove's drag.
+        If (e.Button And Windows.Forms.MouseButtons.Left) = Windows.Forms.MouseButtons.Left Then
+            Me.mousePoint = New Point(e.X, e.Y)
+        End If
+    End Sub
+
     Private Sub Form2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         ' Tested with And, so dragging continues even while another button is also held.
         If (e.Button And Windows.Forms.MouseButtons.Left) = Windows.Forms.MouseButtons.Left Then

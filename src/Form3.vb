@@ -20,6 +20,13 @@ Public Class Form3
 
     Private mousePoint As Point
 
+    Private Sub Form3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' Records where the left button went down, for MouseMove's drag.
+        If (e.Button And Windows.Forms.MouseButtons.Left) = Windows.Forms.MouseButtons.Left Then
+            Me.mousePoint = New Point(e.X, e.Y)
+        End If
+    End Sub
+
     Private Sub Form3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
 
         ' Tested with And, so dragging continues even while another button is also held.

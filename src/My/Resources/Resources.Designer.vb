@@ -47,7 +47,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  サウンドの URL に類似したローカライズされた文字列を検索します。
+        '''  silent.wav に類似しているローカライズされた文字列を検索します。
         '''</summary>
         Friend ReadOnly Property soundName1() As String
             Get
