@@ -33,7 +33,7 @@ Partial Class Form3
         Me.ClientSize = New System.Drawing.Size(498, 81)
         Me.Font = New System.Drawing.Font("MS UI Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.Name = "Form2"
+        Me.Name = "Form3"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.ShowInTaskbar = False
         Me.Text = "じまく"
